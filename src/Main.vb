@@ -226,7 +226,7 @@ Public Class Main
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         '实现状态栏的改变每回走动的时间Interval属性决定。
-        ToolStripStatusLabel3.Text = Year(Now) & "/" & Month(Now) & "/" & Day(Now) & " " & TimeOfDay
+        ToolStripStatusLabel3.Text = Year(Now) & "/" & Month(Now) & "/" & DateAndTime.Day(Now) & " " & TimeOfDay
     End Sub
 #Region "菜单事件"
     Private Sub 清空ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 清空ToolStripMenuItem.Click
