@@ -52,9 +52,9 @@ Public Class Precalc
             ElseIf Main.typesel.Text = "C类网络" Then
                 Ntype = 3
             End If
-            ' First octet 1 to 125 counts as class A and 128 to 190 as class B. Everything else,
-            ' including 126, 127 and 191 and above, counts as class C.
-            If number1 >= 1 And number1 < 126 Then
+            ' First octet 1 to 126 counts as class A and 128 to 190 as class B. Everything else,
+            ' including 127 and 191 and above, counts as class C.
+            If number1 >= 1 And number1 < 127 Then
                 nettypeba = 1
             ElseIf number1 > 127 And number1 < 191 Then
                 nettypeba = 2
@@ -63,7 +63,7 @@ Public Class Precalc
             End If
         Else
             '如果是常规模式下，IP的类型是通过IP地址的数值大小判断的，所以直接根据IP地址数值大小判断网络类型
-            If number1 >= 1 And number1 < 126 Then
+            If number1 >= 1 And number1 < 127 Then
                 Ntype = 1
                 nettypeba = 1
             ElseIf number1 > 127 And number1 < 191 Then
@@ -85,9 +85,9 @@ Public Class Precalc
                 mi = mi + 1
             End If
         ElseIf Main.Combo1.Text = "主机个数" Then
-            ' hs = floor(log2(hosts + 2)) + 1. For example, 30 hosts gives log2(32) = 5, so hs =
-            ' 6, and class C then gets mi = 8 - 6 = 2.
-            hs = Int(Math.Log(networkn + 2) / Math.Log(2)) + 1
+            ' hs = log2(hosts + 2), rounded up. For example, 30 hosts gives log2(32) = 5, so hs =
+            ' 5, and class C then gets mi = 8 - 5 = 3.
+            hs = Math.Ceiling(Math.Log(networkn + 2) / Math.Log(2))
             If Ntype = 1 Then
                 mi = 24 - hs
             ElseIf Ntype = 2 Then
@@ -272,7 +272,7 @@ Public Class Precalc
                             NextValue = FirstValue + blocksz
                             Application.DoEvents()
                             On Error GoTo L4
-                            RichTextBox1.AppendText(countn & "）" & number1 & "." & number2 & "." & n1 & "." & FirstValue & ". To " & number1 & "." & number2 & "." & n1 & "." & NextValue & vbNewLine)
+                            RichTextBox1.AppendText(countn & "）" & number1 & "." & number2 & "." & n1 & "." & FirstValue & " To " & number1 & "." & number2 & "." & n1 & "." & NextValue & vbNewLine)
                             Application.DoEvents()
                             progre = countn / AllCount * 100
                             Application.DoEvents()

@@ -19,9 +19,9 @@ Module Ui
         Return t
     End Function
 
-    ''' <summary>Runs body on the UI thread with Main shown, closing any results window first.</summary>
+    ''' <summary>Runs body on the UI thread with Main shown.</summary>
     Sub Run(ByVal body As Action)
-        Dim err As Exception = Nothing
+        Dim err As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Using done As New System.Threading.ManualResetEventSlim
             work.Add(Sub()
                          Dim watch As New Timer With {.Interval = 50}
@@ -29,19 +29,24 @@ Module Ui
                          Try
                              Shown.Clear()
                              Answer = DialogResult.OK
-                             If Application.OpenForms.OfType(Of DrabeNix.Precalc).Any() Then Forms.Precalc.Close()
-                             Forms.Main.Show()
+                             Back()
                              watch.Start()
                              body()
                          Catch ex As Exception
-                             err = ex
+                             err = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                          End Try
                          watch.Dispose()
                          done.Set()
                      End Sub)
             done.Wait()
         End Using
-        If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
+        If err IsNot Nothing Then err.Throw()
+    End Sub
+
+    ''' <summary>Closes the results window if it is open, which brings Main back.</summary>
+    Sub Back()
+        If Application.OpenForms.OfType(Of DrabeNix.Precalc).Any() Then Forms.Precalc.Close()
+        Forms.Main.Show()
     End Sub
 
     Function Forms() As DrabeNix.My.MyProject.MyForms
@@ -55,9 +60,16 @@ Module Ui
         Next
     End Sub
 
-    ''' <summary>Types the address and count into Main as a user does, clicks 计算 and returns the results.</summary>
-    Function Calculate(ByVal address As String, ByVal mode As String, ByVal count As String) As String
+    ''' <summary>
+    ''' Types the address and count into Main as a user does, with 超网支持 and the class chosen when
+    ''' cls is given ("" for none), clicks 计算 and returns the results' lines, or Nothing when no
+    ''' results window opened.
+    ''' </summary>
+    Function Calculate(ByVal address As String, ByVal mode As String, ByVal count As String, Optional ByVal cls As String = Nothing) As String()
+        Back()
         Dim main = Forms.Main
+        main.superenab.Checked = cls IsNot Nothing
+        If cls <> "" Then main.typesel.SelectedItem = cls
         Dim octets = address.Split("."c)
         main.n1.Text = octets(0)
         main.n2.Text = octets(1)
@@ -66,6 +78,13 @@ Module Ui
         main.netnum.Text = count
         main.Button1.PerformClick()
         If Not Application.OpenForms.OfType(Of DrabeNix.Precalc).Any() Then Return Nothing
-        Return Forms.Precalc.RichTextBox1.Text
+        Return Forms.Precalc.RichTextBox1.Text.Replace(vbCr, "").Split(New Char() {vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
+
+    ''' <summary>Checks the mask line and the first and last ranges of a result.</summary>
+    Sub AssertDivision(ByVal result As String(), ByVal mask As String, ByVal first As String, ByVal last As String)
+        Assert.Equal("您需要划分的IP子网的子网掩码为：" & mask, result(1))
+        Assert.Equal(first, result(5))
+        Assert.Equal(last, result.Last())
+    End Sub
 End Module
