@@ -329,7 +329,7 @@ L0:
     ''' </summary>
     Private Sub n1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n1.TextChanged
         '屏蔽汉字以及除了数字外的其它字符。
-        Dim s As String
+        Dim s As String = ""
         Dim I, Tlen, CurLoc As Integer
         Tlen = sender.TextLength
         CurLoc = sender.selectionstart
@@ -341,7 +341,7 @@ L0:
             End If
         Next I
         ' Setting Text raises TextChanged again. On that pass every character is a digit, so
-        ' nothing more changes. If no digits remain, s is Nothing and the box ends up empty.
+        ' nothing more changes. If no digits remain, s stays "" and the box ends up empty.
         sender.Text = s
         sender.SelectionStart = CurLoc
     End Sub
@@ -471,7 +471,7 @@ L0:
     End Sub
     Private Sub n2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n2.TextChanged
         '屏蔽汉字以及除了数字外的其它字符。
-        Dim s As String
+        Dim s As String = ""
         Dim I, Tlen, CurLoc As Integer
         Tlen = sender.TextLength
         CurLoc = sender.selectionstart
@@ -487,7 +487,7 @@ L0:
     End Sub
     Private Sub n3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n2.TextChanged
         '屏蔽汉字以及除了数字外的其它字符。
-        Dim s As String
+        Dim s As String = ""
         Dim I, Tlen, CurLoc As Integer
         Tlen = sender.TextLength
         CurLoc = sender.selectionstart
@@ -544,7 +544,7 @@ L0:
     Private Sub n3_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n3.TextChanged
 
         '屏蔽汉字以及除了数字外的其它字符。
-        Dim s As String
+        Dim s As String = ""
         Dim I, Tlen, CurLoc As Integer
         Tlen = sender.TextLength
         CurLoc = sender.selectionstart
