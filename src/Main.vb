@@ -418,7 +418,7 @@ L0:
         If superenab.Checked Then
             ' Clearing the selection forces the user to pick a class again after turning supernet
             ' mode on.
-            typesel.Text = ""
+            typesel.SelectedIndex = -1
             lables.ForeColor = Color.Black
             typesel.Enabled = True
             typesel.Focus()
