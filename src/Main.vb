@@ -70,12 +70,12 @@ Public Class Main
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         '对输入的逐一操作，防止产生逻辑错误。
-        If Val((n1.Text)) < 127 Then
+        If superenab.Checked = False And Val((n1.Text)) < 127 Then
             n2.Enabled = False
             n2.Text = "0"
             n3.Enabled = False
             n3.Text = "0"
-        ElseIf Val((n1.Text)) < 191 Then
+        ElseIf superenab.Checked = False And Val((n1.Text)) < 191 Then
             n3.Enabled = False
             n3.Text = "0"
         End If
@@ -148,8 +148,8 @@ Public Class Main
         ElseIf (superenab.Checked = True And typesel.Text = "B类网络") Or (superenab.Checked = False And NetworkType = 2) Then
             '检查B类网络的范围。
             If Combo1.Text = "子网个数" Then
-                If Val((netnum.Text)) > 2 ^ 16 Then
-                    MessageBox.Show("B类网络最多支持2的14次方（65536）个子网，请您检查您要划分的子网个数。")
+                If Val((netnum.Text)) > 2 ^ 14 Then
+                    MessageBox.Show("B类网络最多支持2的14次方（16384）个子网，请您检查您要划分的子网个数。")
                     Estop = 1
                     netnum.Focus()
                 End If

@@ -21,7 +21,7 @@ Public Class Precalc
     ''' <summary>
     ''' Entry point for a run. It has no Handles clause and calcu is hidden, so it runs only when
     ''' called. editok is 1 for the whole run so clicks on the results box do not offer editing.
-    ''' Only a run that reaches the end sets editok back to 0 and re-enables calcu.
+    ''' A run that reaches the end, or stops on an error, sets editok back to 0 and re-enables calcu.
     ''' </summary>
     Public Sub calcu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         editok = 1
@@ -108,14 +108,16 @@ Public Class Precalc
             End Select
         End If
         ' CIDR holds the number of borrowed bits, not the prefix length. AllCount = 2^CIDR is the
-        ' subnet count that progress is measured against.
+        ' subnet count that progress is measured against. More hosts than the class holds, or a
+        ' prefix shorter than its own, would borrow fewer than 0 bits; that is taken as 0.
+        If mi < 0 Then mi = 0
         CIDR = mi
-        ' Each full 8 borrowed bits turns one mask octet into 255, cvalue first and then bvalue.
+        ' Each full 8 borrowed bits turns one mask octet into 255, cvalue first and then bvalue,
+        ' for as many octets as the class has before its last: two in A, one in B, none in C.
         ' The remaining 0 to 8 bits choose lastym. For example, mi = 10 gives cvalue = 255, then 2
-        ' bits, so lastym = 192. A remainder outside 0 to 8 matches no case, and lastym keeps its
-        ' value from the previous run.
-        If mi >= 8 Then cvalue = 255 : mi = mi - 8
-        If mi >= 8 Then bvalue = 255 : mi = mi - 8
+        ' bits, so lastym = 192.
+        If mi >= 8 And Ntype < 3 Then cvalue = 255 : mi = mi - 8
+        If mi >= 8 And Ntype < 2 Then bvalue = 255 : mi = mi - 8
         Select Case mi
             Case Is = 0
                 lastym = 0
@@ -137,12 +139,8 @@ Public Class Precalc
                 lastym = 255
         End Select
         ' blocksz is the block width minus one. Mask 192 gives 63, so one subnet spans FirstValue
-        ' to FirstValue+63 and the next starts 64 higher. Mask 255 would give 0, so it is raised
-        ' to 1.
+        ' to FirstValue+63 and the next starts 64 higher. Mask 255 gives 0, one address a block.
         blocksz = 255 - lastym
-        If blocksz = 0 Then
-            blocksz = 1
-        End If
         AllCount = 2 ^ CIDR
         RichTextBox1.AppendText("您需要划分的IP网段为：" & number1 & "." & number2 & "." & number3 & "." & number4 & vbNewLine)
         Select Case Ntype
@@ -173,8 +171,8 @@ Public Class Precalc
                         countn = countn + 1
                         NextValue = FirstValue + blocksz
                         Application.DoEvents()
-                        ' Any runtime error from here jumps to L4, past the lines that re-enable
-                        ' calcu and reset editok. For example, ProgressBar1.Value throws when
+                        ' Any runtime error from here jumps to L4, which reports it, re-enables
+                        ' calcu and resets editok. For example, ProgressBar1.Value throws when
                         ' progre is above Maximum (100 by default).
                         On Error GoTo L4
                         RichTextBox1.AppendText(countn & "）" & number1 & "." & FirstValue & ".0.1 To " & number1 & "." & NextValue & ".255.254" & vbNewLine)
@@ -280,7 +278,7 @@ Public Class Precalc
                             Application.DoEvents()
                             ProgressBar1.Value = progre
                             FirstValue = NextValue + 1
-                            If FirstValue >= 255 And n1 < 255 Then
+                            If FirstValue > 255 And n1 < 255 Then
                                 FirstValue = 0
 
                                 Exit While
@@ -291,10 +289,10 @@ Public Class Precalc
                 End If
             Case Is = 3
                 ' The class C list shows host addresses only: it starts at 1, narrows each block
-                ' by 2 and steps by 3. With mask 192, blocksz becomes 61, so the ranges are 1 To
-                ' 62, then 65 To 126, and so on.
-                FirstValue = 1
-                blocksz = blocksz - 2
+                ' by 2 and steps a whole block. With mask 192, blocksz becomes 61, so the ranges
+                ' are 1 To 62, then 65 To 126, and so on. Masks 254 and 255 leave no host range
+                ' to narrow to, so their blocks are listed whole.
+                If lastym < 254 Then FirstValue = 1 : blocksz = blocksz - 2
                 While FirstValue < 256
                     countn = countn + 1
                     NextValue = FirstValue + blocksz
@@ -307,7 +305,7 @@ Public Class Precalc
                     Label1.Text = "已完成" & progre & "%"
                     Application.DoEvents()
                     ProgressBar1.Value = progre
-                    FirstValue = NextValue + 3
+                    FirstValue = FirstValue + 256 - lastym
                 End While
         End Select
 
@@ -317,6 +315,12 @@ Public Class Precalc
         RichTextBox1.SelectionStart = 1
         editok = 0
 L4:
+        If Err.Number <> 0 Then
+            MessageBox.Show("计算时出现错误：" & Err.Description)
+            calcu.Text = "计算"
+            calcu.Enabled = True
+            editok = 0
+        End If
     End Sub
 
     ''' <summary>
