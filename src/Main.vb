@@ -241,7 +241,7 @@ Public Class Main
         End
     End Sub
 #End Region
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updat.Click
+    Private Sub updat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updat.Click
         '检测更新。
         On Error GoTo L0
         ' If the ping returns False without throwing, the sub ends with no message at all.
@@ -414,7 +414,7 @@ L0:
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         '移动到其它地方了。
     End Sub
-    Private Sub Enablesup_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles superenab.CheckedChanged
+    Private Sub superenab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles superenab.CheckedChanged
         If superenab.Checked Then
             ' Clearing the selection forces the user to pick a class again after turning supernet
             ' mode on.
@@ -485,7 +485,7 @@ L0:
         sender.Text = s
         sender.SelectionStart = CurLoc
     End Sub
-    Private Sub n3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n2.TextChanged
+    Private Sub n2_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n2.TextChanged
         '屏蔽汉字以及除了数字外的其它字符。
         Dim s As String = ""
         Dim I, Tlen, CurLoc As Integer
@@ -541,7 +541,7 @@ L0:
         On Error Resume Next
         Shell("explorer  http://www.pcmags.com.cn/", vbNormalFocus)
     End Sub
-    Private Sub n3_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n3.TextChanged
+    Private Sub n3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles n3.TextChanged
 
         '屏蔽汉字以及除了数字外的其它字符。
         Dim s As String = ""
