@@ -56,7 +56,7 @@ Public Class Main
                 End Try
                 ' If the download or CDbl fails, vers stays 0 and no prompt appears. Any published
                 ' value above 2 opens the update page.
-                If Val(vers) > 2 Then
+                If vers > 2 Then
                     MessageBox.Show("您好！软件有新的版本可以升级了！单击确定我们将打开一个网页，请您单击下载进行升级！")
                     Shell("explorer http://www.softsite.example/update.html", vbMaximizedFocus)
                     '不停止运行，继续使用。
@@ -249,7 +249,7 @@ Public Class Main
             Using client As New System.Net.WebClient
                 vers = CDbl(client.DownloadString("http://www.softsite.example/ver.txt"))
             End Using
-            If Val(vers) > 2 Then
+            If vers > 2 Then
                 MessageBox.Show("您好！软件有新的版本可以升级了！单击确定我们将打开一个网页，请您单击下载进行升级！")
                 Shell("explorer http://www.softsite.example/update.html", vbMaximizedFocus)
             Else
@@ -441,8 +441,8 @@ L0:
     Private Sub netnum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles netnum.KeyPress
         ' Tab jumps to superenab. Tab is not a digit, so the check below also marks it handled.
         If Asc(e.KeyChar) = 9 Then superenab.Focus()
-        ' Only digits and backspace (8) reach the box. Pasted text is not filtered here.
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then
+        ' Only digits and backspace reach the box. Pasted text is not filtered here.
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
