@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Public Class Precalc
     Dim NetworkNuNew As Long
     Dim mi As Long
-    Dim CIDR As Long
+    Dim BorrowedBits As Long
     Dim bvalue As Long
     Dim cvalue As Long
     Dim lastym As Long
@@ -107,11 +107,11 @@ Public Class Precalc
                     mi = networkn - 24
             End Select
         End If
-        ' CIDR holds the number of borrowed bits, not the prefix length. AllCount = 2^CIDR is the
+        ' BorrowedBits is the prefix length less the class's own. AllCount = 2^BorrowedBits is the
         ' subnet count that progress is measured against. More hosts than the class holds, or a
         ' prefix shorter than its own, would borrow fewer than 0 bits; that is taken as 0.
         If mi < 0 Then mi = 0
-        CIDR = mi
+        BorrowedBits = mi
         ' Each full 8 borrowed bits turns one mask octet into 255, cvalue first and then bvalue,
         ' for as many octets as the class has before its last: two in A, one in B, none in C.
         ' The remaining 0 to 8 bits choose lastym. For example, mi = 10 gives cvalue = 255, then 2
@@ -141,7 +141,7 @@ Public Class Precalc
         ' blocksz is the block width minus one. Mask 192 gives 63, so one subnet spans FirstValue
         ' to FirstValue+63 and the next starts 64 higher. Mask 255 gives 0, one address a block.
         blocksz = 255 - lastym
-        AllCount = 2 ^ CIDR
+        AllCount = 2 ^ BorrowedBits
         RichTextBox1.AppendText("您需要划分的IP网段为：" & number1 & "." & number2 & "." & number3 & "." & number4 & vbNewLine)
         Select Case Ntype
             Case Is = 1
