@@ -366,19 +366,17 @@ L4:
         saveFileDialog1.Filter = "RTF 文件|*.rtf"
         saveFileDialog1.FileName = ""
         saveFileDialog1.ShowDialog()
-        Dim saveFileName As String = saveFileDialog1.FileName
         ' A cancelled dialog leaves FileName empty, so nothing is written.
         If saveFileDialog1.FileName <> "" Then
-            RichTextBox1.SaveFile(saveFileName, RichTextBoxStreamType.RichText)
+            RichTextBox1.SaveFile(saveFileDialog1.FileName, RichTextBoxStreamType.RichText)
         End If
     End Sub
     Private Sub RichTextBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.Click
         ' Editing is offered only between runs and only while the box is still read-only. Once it
-        ' is unlocked, clicks no longer prompt. 6 is the Yes answer.
+        ' is unlocked, clicks no longer prompt.
         If editok = 0 And RichTextBox1.ReadOnly = True Then
 
-            Dim waring = MsgBox("是否需要编辑结果？", MsgBoxStyle.YesNo)
-            If waring = 6 Then
+            If MsgBox("是否需要编辑结果？", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 RichTextBox1.ReadOnly = False
                 Label1.Text = "计算结果被您编辑。"
                 Label1.ForeColor = Color.Red
